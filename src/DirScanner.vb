@@ -1,0 +1,387 @@
+Public Class DirScanner
+
+    Public Event ScanProgress(ByVal foldersScanned As Integer)
+    Dim totalSize As Long
+    Dim nFolders As Integer
+    Public Shared fileformat As Integer
+    Public Shared fileformat2 As Integer
+    Public Shared fileformat3 As Boolean
+    Public Shared MinSize As String = ""
+    Public Shared MaxSize As String = ""
+    Public Shared Range As String = "None"
+
+    ''' <summary>
+    ''' Recursive: totalSize lives on the instance and is never reset here, so each call returns the
+    ''' running total for this object, children included. It reads and writes frm_Main controls
+    ''' directly, so it must run on the UI thread.
+    ''' </summary>
+    Public Function ScanFolder(ByVal folder As String) As Long
+        Dim tSize As String
+        If frm_Main.chk03.Checked = True Then
+            tSize = frm_Main.cb00.Text
+        Else
+            tSize = ""
+        End If
+        Dim seprartorLength As Integer
+        If frm_Main.txt00.Text.StartsWith("\\") Then seprartorLength = 3 Else seprartorLength = 1
+        ' An entry's depth is its "\" segment count minus the root's. Example: C:\Data has 2
+        ' segments, C:\Data\a.txt has 3 (depth 1, no indent), and C:\Data\sub\b.txt has 4 (depth
+        ' 2, one 12-space indent).
+        Dim rootCount As Integer = Split(frm_Main.txt00.Text, "\").Length
+        Dim seprartorCount As Integer = 0
+
+        ' handle files
+        On Error Resume Next
+        ' With On Error Resume Next in force, a failing call in this method moves on to the
+        ' following statement instead of ending the scan.
+        For Each FoundFile As String In IO.Directory.GetFiles(folder)
+            ' DoEvents lets the form process pending messages between files while the scan holds
+            ' the UI thread.
+            Application.DoEvents()
+            Dim finfo As IO.FileInfo = New IO.FileInfo(FoundFile)
+            ' The length is added before the chk01, size range and depth checks, so files that are
+            ' filtered out or not listed still count toward the returned total.
+            totalSize += finfo.Length
+            ' When chk01 is clear no files are listed at this level, though the first file's
+            ' length has already been added.
+            If frm_Main.chk01.Checked = False Then Exit For
+            ' Size Range Checked Changed
+            If frm_Main.chk04.Checked Then
+                If Not CheckSize(finfo.Length) Then
+                    GoTo nextStep
+                End If
+            End If
+            ' Returning Nothing from a Long function gives 0. Each parent level checks stoped
+            ' again after its child returns.
+            If frm_Main.stoped Then Return Nothing
+            Dim SeprartorOld As Integer = Split(FoundFile, "\").Length
+            ' All files of one folder share the same depth, so one file past the limit ends the
+            ' file loop for the whole folder.
+            If fileformat3 = True And (SeprartorOld - rootCount) > fileformat2 Then
+                Exit For
+            Else
+            End If
+            If (SeprartorOld - rootCount) = 1 Then
+                If frm_Main.chk02.Checked = True Then
+                    If frm_Main.rb00.Checked Then
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                    ElseIf frm_Main.rb01.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                        Dim i As New ListViewItem
+                        i.Text = tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        i.SubItems.Add(pf00(FoundFile))
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                        frm_Main.lstResult.Items.Add(i)
+                    ElseIf frm_Main.rb02.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                    End If
+                Else
+                    If frm_Main.rb00.Checked Then
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                    ElseIf frm_Main.rb01.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                    ElseIf frm_Main.rb02.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                        Dim i As New ListViewItem
+                        i.Text = tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.lstResult.Items.Add(i)
+                    End If
+                End If
+            ElseIf (SeprartorOld - rootCount) > 1 Then
+                Dim subSeprartor As Integer = (SeprartorOld - rootCount)
+                Dim tabSubSeprartor As String = ""
+                ' One 12-space block per level past the first, followed by the cb00 prefix. Depth
+                ' 3 gives 24 spaces.
+                For row As Integer = 1 To (subSeprartor - 1)
+                    tabSubSeprartor &= "            "
+                Next
+                tabSubSeprartor &= tSize
+                If frm_Main.chk02.Checked = True Then
+                    If frm_Main.rb00.Checked Then
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                    ElseIf frm_Main.rb02.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                    ElseIf frm_Main.rb01.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+
+                        Dim i As New ListViewItem
+                        i.Text = tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                        i.SubItems.Add(pf00(FoundFile))
+                        frm_Main.lstResult.Items.Add(i)
+                    End If
+                Else
+                    If frm_Main.rb00.Checked Then
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                    ElseIf frm_Main.rb02.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                    ElseIf frm_Main.rb01.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                        Dim i As New ListViewItem
+                        i.Text = tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.lstResult.Items.Add(i)
+                    End If
+                End If
+            End If
+nextStep:
+        Next
+
+        ' get files in child folders
+        For Each nextFolder As String In IO.Directory.GetDirectories(folder)
+            Dim SeprartorOld As Integer = Split(nextFolder, "\").Length
+            If frm_Main.chk00.Checked = True And (SeprartorOld - rootCount) > fileformat2 Then
+                Exit For
+            Else
+                If nextFolder Is Nothing Then
+                    Return Nothing
+                Else
+                    If (SeprartorOld - rootCount) = 1 Then
+                        If frm_Main.chk02.Checked = True Then
+                            If frm_Main.rb00.Checked Then
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                            ElseIf frm_Main.rb02.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                            ElseIf frm_Main.rb01.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                Dim i As New ListViewItem
+                                i.Text = tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                i.SubItems.Add(pf01(nextFolder))
+                                frm_Main.lstResult.Items.Add(i)
+                            End If
+                        Else
+                            If frm_Main.rb00.Checked Then
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                            ElseIf frm_Main.rb02.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                            ElseIf frm_Main.rb01.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                                Dim i As New ListViewItem
+                                i.Text = tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.lstResult.Items.Add(i)
+                            End If
+                        End If
+                    ElseIf (SeprartorOld - rootCount) > 1 Then
+                        Dim subSeprartor As Integer = (SeprartorOld - rootCount)
+                        Dim tabSubSeprartor As String = ""
+                        For row As Integer = 1 To (subSeprartor - 1)
+                            tabSubSeprartor &= "            "
+                        Next
+                        tabSubSeprartor &= tSize
+                        If frm_Main.chk02.Checked = True Then
+                            If frm_Main.rb00.Checked Then
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                            ElseIf frm_Main.rb02.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                            ElseIf frm_Main.rb01.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                Dim i As New ListViewItem
+                                i.Text = tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                i.SubItems.Add(pf01(nextFolder))
+                                frm_Main.lstResult.Items.Add(i)
+                            End If
+                        Else
+                            If frm_Main.rb00.Checked Then
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                            ElseIf frm_Main.rb02.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                            ElseIf frm_Main.rb01.Checked Then
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                                Dim i As New ListViewItem
+                                i.Text = tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.lstResult.Items.Add(i)
+                            End If
+                        End If
+                    End If
+                End If
+            End If
+
+            RaiseEvent ScanProgress(nFolders)
+            If frm_Main.stoped Then Return Nothing
+
+            ' The return value is discarded. The child's sizes reach the caller through totalSize.
+            ScanFolder(nextFolder)
+
+        Next
+        Return totalSize
+    End Function
+    ''' <summary>
+    ''' Formats a file length in 1024-based units rounded to 2 decimals. The thresholds are strict,
+    ''' so 1024 bytes shows "1024 B" and 1536 shows "1.5 KB". The number becomes text with the
+    ''' current culture's decimal separator.
+    ''' </summary>
+    Private Function pf00(file As String) As String
+        Dim res As String = "0"
+        Dim pass As Double = FileIO.FileSystem.GetFileInfo(file).Length
+        Dim ext As String = ""
+        If pass > 1073741824 Then
+            pass = Math.Round(((pass / 1024) / 1024) / 1024, 2)
+            ext = " GB"
+        ElseIf pass > 1048576 Then
+            pass = Math.Round((pass / 1024) / 1024, 2)
+            ext = " MB"
+        ElseIf pass > 1024 Then
+            pass = Math.Round(pass / 1024, 2)
+            ext = " KB"
+        Else : ext = " B"
+        End If
+        res = pass & ext
+        Return res
+    End Function
+    Private Function pf01(file As String) As String
+        Dim res As String = "0"
+        ' FSize walks the whole subtree, so every listed folder reads everything beneath it again.
+        Dim di As New System.IO.DirectoryInfo(file) : Dim diSize As Double = FSize(di)
+        Dim ext As String = ""
+        If diSize > 1073741824 Then
+            diSize = Math.Round(((diSize / 1024) / 1024) / 1024, 2)
+            ext = " GB"
+        ElseIf diSize > 1048576 Then
+            diSize = Math.Round((diSize / 1024) / 1024, 2)
+            ext = " MB"
+        ElseIf diSize > 1024 Then
+            diSize = Math.Round(diSize / 1024, 2)
+            ext = " KB"
+        Else : ext = " B"
+        End If
+        res = diSize & ext
+        Return res
+    End Function
+    ''' <summary>
+    ''' Sums the lengths of all files in this folder and every descendant. A folder that cannot be
+    ''' read throws out of the whole sum.
+    ''' </summary>
+    Private Function FSize(ByVal dirInfo As System.IO.DirectoryInfo) As Long
+        Dim size As Long = 0
+        For Each fi As System.IO.FileInfo In dirInfo.GetFiles()
+            size += fi.Length
+        Next
+        For Each di As System.IO.DirectoryInfo In dirInfo.GetDirectories()
+            size += FSize(di)
+        Next
+        Return size
+    End Function
+    ''' <summary>
+    ''' A Range value other than the four handled ones passes every file. The limits are parsed
+    ''' again for each file checked.
+    ''' </summary>
+    Private Function CheckSize(ByVal fSize As Long) As Boolean
+        Dim res As Boolean = True
+        If Range = "None" Then
+            res = True
+        ElseIf Range = "Min" Then
+            If fSize >= Ranged(MinSize) Then
+                res = True
+            Else : res = False
+            End If
+        ElseIf Range = "Max" Then
+            If fSize <= Ranged(MaxSize) Then
+                res = True
+            Else : res = False
+            End If
+        ElseIf Range = "Both" Then
+            If fSize >= Ranged(MinSize) And fSize <= Ranged(MaxSize) Then
+                res = True
+            Else : res = False
+            End If
+        End If
+        Return res
+    End Function
+    ''' <summary>
+    ''' Parses a limit that ends in an uppercase unit letter: "2K" gives 2048 and "10M" gives
+    ''' 10485760. Any other ending, including an empty string, yields 0, so an empty MaxSize passes
+    ''' only zero-length files. Text that is not numeric makes CLng throw. Replace removes every
+    ''' occurrence of the letter, not just the last one.
+    ''' </summary>
+    Private Function Ranged(ByVal mSize As String) As Long
+        Dim occ As Long
+        If mSize.EndsWith("B") Then
+            occ = CLng(mSize.Replace("B", ""))
+        ElseIf mSize.EndsWith("K") Then
+            occ = CLng(mSize.Replace("K", "")) * 1024
+        ElseIf mSize.EndsWith("M") Then
+            occ = CLng(mSize.Replace("M", "")) * 1024 * 1024
+        ElseIf mSize.EndsWith("G") Then
+            occ = CLng(mSize.Replace("G", "")) * 1024 * 1024 * 1024
+        ElseIf mSize.EndsWith("T") Then
+            ' This is Long arithmetic, so 8388608T or more overflows and throws an
+            ' OverflowException.
+            occ = CLng(mSize.Replace("T", "")) * 1024 * 1024 * 1024 * 1024
+        End If
+        Return occ
+    End Function
+    Public Event ScanTimerProgress(ByVal foldersScanned As Integer, ByRef cancel As Boolean)
+    ''' <summary>
+    ''' A start of 0 (Nothing for Double) means unset. The value stays on the instance across calls,
+    ''' so a later scan on the same object keeps the earlier timer.
+    ''' </summary>
+    Private start As Double
+    ''' <summary>
+    ''' Sums sizes only and lists nothing. ScanTimerProgress fires at most every three seconds, and
+    ''' its ByRef cancel lets the handler stop the walk.
+    ''' </summary>
+    Public Function ScanTimerFolder(ByVal folder As String) As Long
+        ' timer-based scanning
+
+        ' raises the progress event at most every three seconds
+        Const triggerTime As Double = 3000   ' 3000 millisecs
+
+        ' timer
+        If start = Nothing Then start = Now.TimeOfDay.TotalMilliseconds
+
+        ' get files in current folder
+        For Each file As String In IO.Directory.GetFiles(folder)
+            ' get total size of folder
+            Dim finfo As IO.FileInfo = New IO.FileInfo(file)
+            totalSize += finfo.Length
+        Next
+
+
+        ' get files in child folders
+        For Each nextFolder As String In IO.Directory.GetDirectories(folder)
+            ' trigger timer
+            If Now.TimeOfDay.TotalMilliseconds > start + triggerTime Then
+                Dim cancel As Boolean
+                RaiseEvent ScanTimerProgress(nFolders, cancel)
+                ' Exit Function returns 0 from this level only. The parent's loop goes on with its
+                ' next subfolder.
+                If cancel Then Exit Function
+                ' restart timer
+                start = Now.TimeOfDay.TotalMilliseconds
+            End If
+
+            ' A folder is counted just before the walk descends into it, and this count is what
+            ' ScanTimerProgress reports.
+            nFolders += 1
+
+            ' recursive
+            ScanTimerFolder(nextFolder)
+
+        Next
+
+        ' return totalSize to app so it can display total size of folder
+        Return totalSize
+
+    End Function
+End Class
