@@ -24,10 +24,10 @@ Public Class DirScanner
         End If
         Dim seprartorLength As Integer
         If frm_Main.txt00.Text.StartsWith("\\") Then seprartorLength = 3 Else seprartorLength = 1
-        ' An entry's depth is its "\" segment count minus the root's. Example: C:\Data has 2
+        ' An entry's depth is its separator segment count minus the root's. Example: C:\Data has 2
         ' segments, C:\Data\a.txt has 3 (depth 1, no indent), and C:\Data\sub\b.txt has 4 (depth
-        ' 2, one 12-space indent).
-        Dim rootCount As Integer = Split(frm_Main.txt00.Text, "\").Length
+        ' 2, one 12-space indent). Under Mono the separator is "/".
+        Dim rootCount As Integer = Split(frm_Main.txt00.Text, IO.Path.DirectorySeparatorChar).Length
         Dim seprartorCount As Integer = 0
 
         ' handle files
@@ -54,7 +54,7 @@ Public Class DirScanner
             ' Returning Nothing from a Long function gives 0. Each parent level checks stoped
             ' again after its child returns.
             If frm_Main.stoped Then Return Nothing
-            Dim SeprartorOld As Integer = Split(FoundFile, "\").Length
+            Dim SeprartorOld As Integer = Split(FoundFile, IO.Path.DirectorySeparatorChar).Length
             ' All files of one folder share the same depth, so one file past the limit ends the
             ' file loop for the whole folder.
             If fileformat3 = True And (SeprartorOld - rootCount) > fileformat2 Then
@@ -138,7 +138,7 @@ nextStep:
 
         ' get files in child folders
         For Each nextFolder As String In IO.Directory.GetDirectories(folder)
-            Dim SeprartorOld As Integer = Split(nextFolder, "\").Length
+            Dim SeprartorOld As Integer = Split(nextFolder, IO.Path.DirectorySeparatorChar).Length
             If frm_Main.chk00.Checked = True And (SeprartorOld - rootCount) > fileformat2 Then
                 Exit For
             Else
