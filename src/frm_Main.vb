@@ -112,7 +112,7 @@ Public Class frm_Main
                 Dim Exp As New CALRIVIOLib.ExportData.Export("Win")
                 Dim cols() = New Integer() {0, 1}
                 Dim headers() = New String() {"Name", "Size"}
-                Exp.ExportDetails(dt, cols, headers, CALRIVIOLib.ExportData.Export.ExportFormat.Excel, Save.FileName)
+                Exp.ExportDetails(dt, cols, headers, CALRIVIOLib.ExportData.Export.ExportFormat.CSV, Save.FileName)
             End If
         Else
 
