@@ -182,17 +182,17 @@ Public Class frm_Main
         ' whatever value it held before.
         If Me.chk04.Checked Then
             If Me.rb03.Checked Then
-                DirScanner.Range = "Min"
+                DirScanner.Range = "Max"
                 ' The text goes through unparsed, with its unit letter, in the form shown by the
                 ' Help hint.
-                DirScanner.MinSize = Me.txt02.Text
+                DirScanner.MaxSize = Me.txt02.Text
             ElseIf Me.rb04.Checked Then
                 DirScanner.Range = "Both"
                 DirScanner.MinSize = Me.txt03.Text
                 DirScanner.MaxSize = Me.txt05.Text
             ElseIf Me.rb05.Checked Then
-                DirScanner.Range = "Max"
-                DirScanner.MaxSize = Me.txt04.Text
+                DirScanner.Range = "Min"
+                DirScanner.MinSize = Me.txt04.Text
             End If
         Else
             ' Turns off any size filter left from an earlier run.
