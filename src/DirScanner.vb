@@ -84,12 +84,12 @@ Public Class DirScanner
                     ElseIf frm_Main.rb01.Checked Then
                         frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
                         frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
-                    ElseIf frm_Main.rb02.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
                         Dim i As New ListViewItem
                         i.Text = tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
                         frm_Main.lstResult.Items.Add(i)
+                    ElseIf frm_Main.rb02.Checked Then
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
                     End If
                 End If
             ElseIf (SeprartorOld - rootCount) > 1 Then
