@@ -311,23 +311,23 @@ nextStep:
     ''' <summary>
     ''' Parses a limit that ends in an uppercase unit letter: "2K" gives 2048 and "10M" gives
     ''' 10485760. Any other ending, including an empty string, yields 0, so an empty MaxSize passes
-    ''' only zero-length files. Text that is not numeric makes CLng throw. Replace removes every
+    ''' only zero-length files. Text that is not numeric makes CDbl throw. Replace removes every
     ''' occurrence of the letter, not just the last one.
     ''' </summary>
     Private Function Ranged(ByVal mSize As String) As Long
         Dim occ As Long
         If mSize.EndsWith("B") Then
-            occ = CLng(mSize.Replace("B", ""))
+            occ = CDbl(mSize.Replace("B", ""))
         ElseIf mSize.EndsWith("K") Then
-            occ = CLng(mSize.Replace("K", "")) * 1024
+            occ = CDbl(mSize.Replace("K", "")) * 1024
         ElseIf mSize.EndsWith("M") Then
-            occ = CLng(mSize.Replace("M", "")) * 1024 * 1024
+            occ = CDbl(mSize.Replace("M", "")) * 1024 * 1024
         ElseIf mSize.EndsWith("G") Then
-            occ = CLng(mSize.Replace("G", "")) * 1024 * 1024 * 1024
+            occ = CDbl(mSize.Replace("G", "")) * 1024 * 1024 * 1024
         ElseIf mSize.EndsWith("T") Then
-            ' This is Long arithmetic, so 8388608T or more overflows and throws an
+            ' The product is rounded into a Long, so 8388608T or more overflows and throws an
             ' OverflowException.
-            occ = CLng(mSize.Replace("T", "")) * 1024 * 1024 * 1024 * 1024
+            occ = CDbl(mSize.Replace("T", "")) * 1024 * 1024 * 1024 * 1024
         End If
         Return occ
     End Function
