@@ -42,9 +42,9 @@ Public Class DirScanner
             ' The length is added before the chk01, size range and depth checks, so files that are
             ' filtered out or not listed still count toward the returned total.
             totalSize += finfo.Length
-            ' When chk01 is clear no files are listed at this level, though the first file's
-            ' length has already been added.
-            If frm_Main.chk01.Checked = False Then Exit For
+            ' When chk01 is clear no files are listed at this level, though every file's length
+            ' is still added.
+            If frm_Main.chk01.Checked = False Then GoTo nextStep
             ' Size Range Checked Changed
             If frm_Main.chk04.Checked Then
                 If Not CheckSize(finfo.Length) Then
@@ -217,6 +217,7 @@ nextStep:
                 End If
             End If
 
+            nFolders += 1
             RaiseEvent ScanProgress(nFolders)
             If frm_Main.stoped Then Return Nothing
 

@@ -115,6 +115,23 @@ Public Class ScanTests
     End Sub
 
     <Fact>
+    Public Sub ScanFolderCountsEveryFileAndReportsEachFolderWithFilesHidden()
+        MainForm()
+        Dim extra As String = Path.Combine(Tree, "e.txt")
+        File.WriteAllBytes(extra, New Byte(49) {})
+        Try
+            Dim scanner As New Global.QuariTo.DirScanner()
+            Dim reported As New List(Of Integer)
+            AddHandler scanner.ScanProgress, Sub(count) reported.Add(count)
+
+            Assert.Equal(4350L, scanner.ScanFolder(Tree))
+            Assert.Equal({1, 2}, reported)
+        Finally
+            File.Delete(extra)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ScanTimerFolderReturnsTheTreesTotalSize()
         Assert.Equal(4300L, New Global.QuariTo.DirScanner().ScanTimerFolder(Tree))
     End Sub
