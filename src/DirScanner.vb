@@ -349,7 +349,7 @@ nextStep:
         Const triggerTime As Double = 3000   ' 3000 millisecs
 
         ' timer
-        If start = Nothing Then start = Now.TimeOfDay.TotalMilliseconds
+        If start = Nothing Then start = Now.Ticks / TimeSpan.TicksPerMillisecond
 
         ' get files in current folder
         For Each file As String In IO.Directory.GetFiles(folder)
@@ -362,14 +362,14 @@ nextStep:
         ' get files in child folders
         For Each nextFolder As String In IO.Directory.GetDirectories(folder)
             ' trigger timer
-            If Now.TimeOfDay.TotalMilliseconds > start + triggerTime Then
+            If Now.Ticks / TimeSpan.TicksPerMillisecond > start + triggerTime Then
                 Dim cancel As Boolean
                 RaiseEvent ScanTimerProgress(nFolders, cancel)
                 ' Exit Function returns 0 from this level only. The parent's loop goes on with its
                 ' next subfolder.
                 If cancel Then Exit Function
                 ' restart timer
-                start = Now.TimeOfDay.TotalMilliseconds
+                start = Now.Ticks / TimeSpan.TicksPerMillisecond
             End If
 
             ' A folder is counted just before the walk descends into it, and this count is what
