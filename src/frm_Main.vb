@@ -83,11 +83,10 @@ Public Class frm_Main
         Save.Title = "Save Report To Text"
 
         If Save.ShowDialog = DialogResult.OK Then
-            ' EndsWith is case-sensitive, so a name ending in ".TXT" matches no branch and nothing
-            ' is written.
-            If Save.FileName.EndsWith(".txt") Then
+            ' The extension is matched ignoring case, so a name ending in ".TXT" is written as text.
+            If Save.FileName.EndsWith(".txt", StringComparison.OrdinalIgnoreCase) Then
                 FileIO.FileSystem.WriteAllText(Save.FileName, Me.txtResults.Text, False, System.Text.Encoding.Default)
-            ElseIf Save.FileName.EndsWith(".xls") Then
+            ElseIf Save.FileName.EndsWith(".xls", StringComparison.OrdinalIgnoreCase) Then
                 Dim dt As New DataTable
                 For Each Col As DataGridViewColumn In Me.dgvResult.Columns
                     dt.Columns.Add(Col.HeaderText)
@@ -101,7 +100,7 @@ Public Class frm_Main
                 Dim cols() = New Integer() {0, 1}
                 Dim headers() = New String() {"Name", "Size"}
                 Exp.ExportDetails(dt, CALRIVIOLib.ExportData.Export.ExportFormat.Excel, Save.FileName)
-            ElseIf Save.FileName.EndsWith(".csv") Then
+            ElseIf Save.FileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then
                 Dim dt As New DataTable
                 For Each Col As DataGridViewColumn In Me.dgvResult.Columns
                     dt.Columns.Add(Col.HeaderText)
