@@ -206,8 +206,8 @@ Public Class frm_Main
         ' Counts the path's segments as the base depth. For example, "C:\Data\Logs" splits into 3,
         ' while "C:\" gives 2 because the trailing backslash leaves an empty segment.
         DirScanner.fileformat = pathname.Split("\"c).Length
-        ' The "#,###" format gives 1234567 as "1,234,567", but a total of 0 gives an empty string.
-        Me.txt.AppendText("The files in Program_Files occupy " & objDirScanner.ScanFolder(pathname).ToString("#,###") & " bytes on the drive")
+        ' The "#,##0" format gives 1234567 as "1,234,567" and a total of 0 as "0".
+        Me.txt.AppendText("The files in Program_Files occupy " & objDirScanner.ScanFolder(pathname).ToString("#,##0") & " bytes on the drive")
     End Sub
 
     Private Sub bt03_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bt03.Click
