@@ -3,9 +3,9 @@ Public Class DirScanner
     Public Event ScanProgress(ByVal foldersScanned As Integer)
     Dim totalSize As Long
     Dim nFolders As Integer
-    Public Shared fileformat As Integer
-    Public Shared fileformat2 As Integer
-    Public Shared fileformat3 As Boolean
+    Public Shared BaseDepth As Integer
+    Public Shared DepthLimit As Integer
+    Public Shared DepthLimited As Boolean
     Public Shared MinSize As String = ""
     Public Shared MaxSize As String = ""
     Public Shared Range As String = "None"
@@ -57,7 +57,7 @@ Public Class DirScanner
             Dim SeprartorOld As Integer = Split(FoundFile, IO.Path.DirectorySeparatorChar).Length
             ' All files of one folder share the same depth, so one file past the limit ends the
             ' file loop for the whole folder.
-            If fileformat3 = True And (SeprartorOld - rootCount) > fileformat2 Then
+            If DepthLimited = True And (SeprartorOld - rootCount) > DepthLimit Then
                 Exit For
             Else
             End If
@@ -139,7 +139,7 @@ nextStep:
         ' get files in child folders
         For Each nextFolder As String In IO.Directory.GetDirectories(folder)
             Dim SeprartorOld As Integer = Split(nextFolder, IO.Path.DirectorySeparatorChar).Length
-            If frm_Main.chk00.Checked = True And (SeprartorOld - rootCount) > fileformat2 Then
+            If frm_Main.chk00.Checked = True And (SeprartorOld - rootCount) > DepthLimit Then
                 Exit For
             Else
                 If nextFolder Is Nothing Then

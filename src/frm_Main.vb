@@ -165,16 +165,16 @@ Public Class frm_Main
         If Me.chk00.Checked Then
             ' These settings are Shared on DirScanner and persist between runs, so both branches
             ' must write them.
-            DirScanner.fileformat3 = True
+            DirScanner.DepthLimited = True
             ' Val reads only the leading number, so "abc" becomes 0 and "3x" becomes 3. CInt then
             ' rounds halves to even, so "2.5" becomes 2.
-            DirScanner.fileformat2 = CInt(Val(Me.txt01.Text))
+            DirScanner.DepthLimit = CInt(Val(Me.txt01.Text))
         ElseIf Me.chk00.Checked = False Then
 
 
-            DirScanner.fileformat3 = False
+            DirScanner.DepthLimited = False
             ' Clears any depth limit left over from an earlier run.
-            DirScanner.fileformat2 = 0
+            DirScanner.DepthLimit = 0
         End If
 
         ' Only the fields for the chosen mode are written here. The other size field keeps
@@ -205,7 +205,7 @@ Public Class frm_Main
         Dim pathname As String = Me.txt00.Text
         ' Counts the path's segments as the base depth. For example, "C:\Data\Logs" splits into 3,
         ' while "C:\" gives 2 because the trailing backslash leaves an empty segment.
-        DirScanner.fileformat = pathname.Split("\"c).Length
+        DirScanner.BaseDepth = pathname.Split("\"c).Length
         ' The "#,##0" format gives 1234567 as "1,234,567" and a total of 0 as "0".
         Me.txt.AppendText("The files in Program_Files occupy " & objDirScanner.ScanFolder(pathname).ToString("#,##0") & " bytes on the drive")
     End Sub
