@@ -64,18 +64,18 @@ Public Class DirScanner
             If (SeprartorOld - rootCount) = 1 Then
                 If frm_Main.chk02.Checked = True Then
                     If frm_Main.rb00.Checked Then
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
                     ElseIf frm_Main.rb01.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
                         Dim i As New ListViewItem
                         i.Text = tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
-                        i.SubItems.Add(pf00(FoundFile))
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                        i.SubItems.Add(FormatFileSize(FoundFile))
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
                         frm_Main.lstResult.Items.Add(i)
                     ElseIf frm_Main.rb02.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
                     End If
                 Else
                     If frm_Main.rb00.Checked Then
@@ -103,18 +103,18 @@ Public Class DirScanner
                 tabSubSeprartor &= tSize
                 If frm_Main.chk02.Checked = True Then
                     If frm_Main.rb00.Checked Then
-                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
                     ElseIf frm_Main.rb02.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
-                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
                     ElseIf frm_Main.rb01.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & pf00(FoundFile) & "}"
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
 
                         Dim i As New ListViewItem
                         i.Text = tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name
-                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, pf00(FoundFile))
-                        i.SubItems.Add(pf00(FoundFile))
+                        frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
+                        i.SubItems.Add(FormatFileSize(FoundFile))
                         frm_Main.lstResult.Items.Add(i)
                     End If
                 Else
@@ -148,17 +148,17 @@ nextStep:
                     If (SeprartorOld - rootCount) = 1 Then
                         If frm_Main.chk02.Checked = True Then
                             If frm_Main.rb00.Checked Then
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
                             ElseIf frm_Main.rb02.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
                             ElseIf frm_Main.rb01.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
                                 Dim i As New ListViewItem
                                 i.Text = tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
-                                i.SubItems.Add(pf01(nextFolder))
+                                i.SubItems.Add(FormatFolderSize(nextFolder))
                                 frm_Main.lstResult.Items.Add(i)
                             End If
                         Else
@@ -185,17 +185,17 @@ nextStep:
                         tabSubSeprartor &= tSize
                         If frm_Main.chk02.Checked = True Then
                             If frm_Main.rb00.Checked Then
-                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
                             ElseIf frm_Main.rb02.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
-                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
                             ElseIf frm_Main.rb01.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & pf01(nextFolder) & "}"
-                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, pf01(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
                                 Dim i As New ListViewItem
                                 i.Text = tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
-                                i.SubItems.Add(pf01(nextFolder))
+                                i.SubItems.Add(FormatFolderSize(nextFolder))
                                 frm_Main.lstResult.Items.Add(i)
                             End If
                         Else
@@ -232,7 +232,7 @@ nextStep:
     ''' so 1024 bytes shows "1024 B" and 1536 shows "1.5 KB". The number becomes text with the
     ''' current culture's decimal separator.
     ''' </summary>
-    Private Function pf00(file As String) As String
+    Private Function FormatFileSize(file As String) As String
         Dim res As String = "0"
         Dim pass As Double = FileIO.FileSystem.GetFileInfo(file).Length
         Dim ext As String = ""
@@ -250,7 +250,7 @@ nextStep:
         res = pass & ext
         Return res
     End Function
-    Private Function pf01(file As String) As String
+    Private Function FormatFolderSize(file As String) As String
         Dim res As String = "0"
         ' FSize walks the whole subtree, so every listed folder reads everything beneath it again.
         Dim di As New System.IO.DirectoryInfo(file) : Dim diSize As Double = FSize(di)

@@ -65,7 +65,7 @@ Public Class frm_Main
         End If
 
 
-        ps00()
+        PrintDirectory()
     End Sub
 
     Private Sub btn04_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn04.Click
@@ -159,7 +159,7 @@ Public Class frm_Main
 
 #End Region
 
-    Private Sub ps00()
+    Private Sub PrintDirectory()
         Me.txtResults.Text = "Selected Path = " + Me.txt00.Text
 
         If Me.chk00.Checked Then
