@@ -16,19 +16,16 @@ Public Class DirScanner
     ''' directly, so it must run on the UI thread.
     ''' </summary>
     Public Function ScanFolder(ByVal folder As String) As Long
-        Dim tSize As String
+        Dim prefix As String
         If frm_Main.chk03.Checked = True Then
-            tSize = frm_Main.cb00.Text
+            prefix = frm_Main.cb00.Text
         Else
-            tSize = ""
+            prefix = ""
         End If
-        Dim seprartorLength As Integer
-        If frm_Main.txt00.Text.StartsWith("\\") Then seprartorLength = 3 Else seprartorLength = 1
         ' An entry's depth is its separator segment count minus the root's. Example: C:\Data has 2
         ' segments, C:\Data\a.txt has 3 (depth 1, no indent), and C:\Data\sub\b.txt has 4 (depth
         ' 2, one 12-space indent). Under Mono the separator is "/".
         Dim rootCount As Integer = Split(frm_Main.txt00.Text, IO.Path.DirectorySeparatorChar).Length
-        Dim seprartorCount As Integer = 0
 
         ' handle files
         On Error Resume Next
@@ -54,53 +51,53 @@ Public Class DirScanner
             ' Returning Nothing from a Long function gives 0. Each parent level checks stoped
             ' again after its child returns.
             If frm_Main.stoped Then Return Nothing
-            Dim SeprartorOld As Integer = Split(FoundFile, IO.Path.DirectorySeparatorChar).Length
+            Dim segmentCount As Integer = Split(FoundFile, IO.Path.DirectorySeparatorChar).Length
             ' All files of one folder share the same depth, so one file past the limit ends the
             ' file loop for the whole folder.
-            If DepthLimited = True And (SeprartorOld - rootCount) > DepthLimit Then
+            If DepthLimited = True And (segmentCount - rootCount) > DepthLimit Then
                 Exit For
             Else
             End If
-            If (SeprartorOld - rootCount) = 1 Then
+            If (segmentCount - rootCount) = 1 Then
                 If frm_Main.chk02.Checked = True Then
                     If frm_Main.rb00.Checked Then
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
                     ElseIf frm_Main.rb01.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
                         Dim i As New ListViewItem
-                        i.Text = tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        i.Text = prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name
                         i.SubItems.Add(FormatFileSize(FoundFile))
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
+                        frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
                         frm_Main.lstResult.Items.Add(i)
                     ElseIf frm_Main.rb02.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name & "        {Size=" & FormatFileSize(FoundFile) & "}"
+                        frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
                     End If
                 Else
                     If frm_Main.rb00.Checked Then
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name
                     ElseIf frm_Main.rb01.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
                         Dim i As New ListViewItem
-                        i.Text = tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        i.Text = prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name
                         frm_Main.lstResult.Items.Add(i)
                     ElseIf frm_Main.rb02.Checked Then
-                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name
-                        frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
+                        frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name
+                        frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetFileInfo(FoundFile).Name)
                     End If
                 End If
-            ElseIf (SeprartorOld - rootCount) > 1 Then
-                Dim subSeprartor As Integer = (SeprartorOld - rootCount)
+            ElseIf (segmentCount - rootCount) > 1 Then
+                Dim subSeprartor As Integer = (segmentCount - rootCount)
                 Dim tabSubSeprartor As String = ""
                 ' One 12-space block per level past the first, followed by the cb00 prefix. Depth
                 ' 3 gives 24 spaces.
-                For row As Integer = 1 To (subSeprartor - 1)
+                For level As Integer = 1 To (subSeprartor - 1)
                     tabSubSeprartor &= "            "
                 Next
-                tabSubSeprartor &= tSize
+                tabSubSeprartor &= prefix
                 If frm_Main.chk02.Checked = True Then
                     If frm_Main.rb00.Checked Then
                         frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetFileInfo(FoundFile).Name, FormatFileSize(FoundFile))
@@ -138,51 +135,51 @@ nextStep:
 
         ' get files in child folders
         For Each nextFolder As String In IO.Directory.GetDirectories(folder)
-            Dim SeprartorOld As Integer = Split(nextFolder, IO.Path.DirectorySeparatorChar).Length
-            If frm_Main.chk00.Checked = True And (SeprartorOld - rootCount) > DepthLimit Then
+            Dim segmentCount As Integer = Split(nextFolder, IO.Path.DirectorySeparatorChar).Length
+            If frm_Main.chk00.Checked = True And (segmentCount - rootCount) > DepthLimit Then
                 Exit For
             Else
                 If nextFolder Is Nothing Then
                     Return Nothing
                 Else
-                    If (SeprartorOld - rootCount) = 1 Then
+                    If (segmentCount - rootCount) = 1 Then
                         If frm_Main.chk02.Checked = True Then
                             If frm_Main.rb00.Checked Then
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
                             ElseIf frm_Main.rb02.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
                             ElseIf frm_Main.rb01.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name & "        {Size=" & FormatFolderSize(nextFolder) & "}"
+                                frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
                                 Dim i As New ListViewItem
-                                i.Text = tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                i.Text = prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
                                 i.SubItems.Add(FormatFolderSize(nextFolder))
                                 frm_Main.lstResult.Items.Add(i)
                             End If
                         Else
                             If frm_Main.rb00.Checked Then
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
                             ElseIf frm_Main.rb02.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
                             ElseIf frm_Main.rb01.Checked Then
-                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
-                                frm_Main.dgvResult.Rows.Add(tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
+                                frm_Main.txtResults.Text = frm_Main.txtResults.Text & vbCrLf & prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                frm_Main.dgvResult.Rows.Add(prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name)
                                 Dim i As New ListViewItem
-                                i.Text = tSize & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
+                                i.Text = prefix & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name
                                 frm_Main.lstResult.Items.Add(i)
                             End If
                         End If
-                    ElseIf (SeprartorOld - rootCount) > 1 Then
-                        Dim subSeprartor As Integer = (SeprartorOld - rootCount)
+                    ElseIf (segmentCount - rootCount) > 1 Then
+                        Dim subSeprartor As Integer = (segmentCount - rootCount)
                         Dim tabSubSeprartor As String = ""
-                        For row As Integer = 1 To (subSeprartor - 1)
+                        For level As Integer = 1 To (subSeprartor - 1)
                             tabSubSeprartor &= "            "
                         Next
-                        tabSubSeprartor &= tSize
+                        tabSubSeprartor &= prefix
                         If frm_Main.chk02.Checked = True Then
                             If frm_Main.rb00.Checked Then
                                 frm_Main.dgvResult.Rows.Add(tabSubSeprartor & FileIO.FileSystem.GetDirectoryInfo(nextFolder).Name, FormatFolderSize(nextFolder))
@@ -234,20 +231,20 @@ nextStep:
     ''' </summary>
     Private Function FormatFileSize(file As String) As String
         Dim res As String = "0"
-        Dim pass As Double = FileIO.FileSystem.GetFileInfo(file).Length
+        Dim size As Double = FileIO.FileSystem.GetFileInfo(file).Length
         Dim ext As String = ""
-        If pass > 1073741824 Then
-            pass = Math.Round(((pass / 1024) / 1024) / 1024, 2)
+        If size > 1073741824 Then
+            size = Math.Round(((size / 1024) / 1024) / 1024, 2)
             ext = " GB"
-        ElseIf pass > 1048576 Then
-            pass = Math.Round((pass / 1024) / 1024, 2)
+        ElseIf size > 1048576 Then
+            size = Math.Round((size / 1024) / 1024, 2)
             ext = " MB"
-        ElseIf pass > 1024 Then
-            pass = Math.Round(pass / 1024, 2)
+        ElseIf size > 1024 Then
+            size = Math.Round(size / 1024, 2)
             ext = " KB"
         Else : ext = " B"
         End If
-        res = pass & ext
+        res = size & ext
         Return res
     End Function
     Private Function FormatFolderSize(file As String) As String
@@ -316,21 +313,21 @@ nextStep:
     ''' occurrence of the letter, not just the last one.
     ''' </summary>
     Private Function Ranged(ByVal mSize As String) As Long
-        Dim occ As Long
+        Dim bytes As Long
         If mSize.EndsWith("B") Then
-            occ = CDbl(mSize.Replace("B", ""))
+            bytes = CDbl(mSize.Replace("B", ""))
         ElseIf mSize.EndsWith("K") Then
-            occ = CDbl(mSize.Replace("K", "")) * 1024
+            bytes = CDbl(mSize.Replace("K", "")) * 1024
         ElseIf mSize.EndsWith("M") Then
-            occ = CDbl(mSize.Replace("M", "")) * 1024 * 1024
+            bytes = CDbl(mSize.Replace("M", "")) * 1024 * 1024
         ElseIf mSize.EndsWith("G") Then
-            occ = CDbl(mSize.Replace("G", "")) * 1024 * 1024 * 1024
+            bytes = CDbl(mSize.Replace("G", "")) * 1024 * 1024 * 1024
         ElseIf mSize.EndsWith("T") Then
             ' The product is rounded into a Long, so 8388608T or more overflows and throws an
             ' OverflowException.
-            occ = CDbl(mSize.Replace("T", "")) * 1024 * 1024 * 1024 * 1024
+            bytes = CDbl(mSize.Replace("T", "")) * 1024 * 1024 * 1024 * 1024
         End If
-        Return occ
+        Return bytes
     End Function
     Public Event ScanTimerProgress(ByVal foldersScanned As Integer, ByRef cancel As Boolean)
     ''' <summary>
