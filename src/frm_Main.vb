@@ -97,8 +97,6 @@ Public Class frm_Main
                     dt.Rows.Add(row.Cells(0).Value, row.Cells(1).Value)
                 Next
                 Dim Exp As New CALRIVIOLib.ExportData.Export("Win")
-                Dim cols() = New Integer() {0, 1}
-                Dim headers() = New String() {"Name", "Size"}
                 Exp.ExportDetails(dt, CALRIVIOLib.ExportData.Export.ExportFormat.Excel, Save.FileName)
             ElseIf Save.FileName.EndsWith(".csv", StringComparison.OrdinalIgnoreCase) Then
                 Dim dt As New DataTable
